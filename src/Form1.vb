@@ -214,7 +214,7 @@ Public Class Form1
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         If DGV1.SelectedCells.Count > 0 Then
-            DGV1.Rows.RemoveAt(DGV1.CurrentRow.Index)
+            DGV1.Rows.RemoveAt(DGV1.SelectedCells(0).RowIndex)
         End If
     End Sub
 
@@ -229,7 +229,7 @@ Public Class Form1
                 Helper.VoyDataSet.Tables("VoyageTable").Rows.Add(r.Cells(0).Value, r.Cells(1).Value, r.Cells(2).Value, r.Cells(3).Value, r.Cells(4).Value)
             Next
 
-            Helper.VoyDataSet.WriteXml(Path.Combine(Application.StartupPath, Helper.VoyFile))
+            Helper.VoyDataSet.WriteXml(Path.Combine(Application.StartupPath, Helper.VoyFile), XmlWriteMode.WriteSchema)
             MsgBox("Your changes saved successfully.")
 
             cbVoyage1.Items.Clear()

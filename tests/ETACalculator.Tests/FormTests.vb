@@ -187,18 +187,35 @@ Public Class FormTests
         Dim added = form.DGV1.Rows(1)
         Assert.Equal({"", "", "", "00:00", "00:00"}, Texts(added.Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value)))
         Assert.True(added.Cells(0).Selected)
-        added.SetValues("Suez - Jeddah", "650", "13", "+02:00", "+03:00")
 
-        form.DGV1.CurrentCell = form.DGV1.Rows(0).Cells(0)
+        ' The highlighted new row goes, not the first row.
         form.Button4.PerformClick()
-        Assert.Equal(1, form.DGV1.Rows.Count)
+        Assert.Equal({AdenMumbai}, form.DGV1.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)))
 
+        form.Button3.PerformClick()
+        form.DGV1.Rows(1).SetValues("Suez - Jeddah", "650", "13", "+02:00", "+03:00")
         Assert.Contains("Your changes saved successfully.", MessageOf(Sub() form.Button2.PerformClick()))
         Dim saved As New DataSet()
         saved.ReadXml(Helper.VoyFile)
-        Assert.Equal({"Suez - Jeddah", "650", "13", "+02:00", "+03:00"}, Texts(saved.Tables("VoyageTable").Rows.Cast(Of DataRow).Single().ItemArray))
-        Assert.Equal({"Suez - Jeddah"}, Texts(form.cbVoyage1.Items))
-        Assert.Equal({"Suez - Jeddah"}, Texts(form.cbVoyage2.Items))
+        Assert.Equal({"Suez - Jeddah", "650", "13", "+02:00", "+03:00"}, Texts(saved.Tables("VoyageTable").Rows(1).ItemArray))
+        Assert.Equal({AdenMumbai, "Suez - Jeddah"}, Texts(form.cbVoyage1.Items))
+        Assert.Equal({AdenMumbai, "Suez - Jeddah"}, Texts(form.cbVoyage2.Items))
+    End Sub
+
+    <Fact>
+    Public Sub VoyageTable_SavedEmpty_StartsAgainWithTheEmptyTable()
+        Dim form = Start()
+        form.TabControl1.SelectedTab = form.TabPage3
+        form.DGV1.Rows(0).Cells(0).Selected = True
+        form.Button4.PerformClick()
+        MessageOf(Sub() form.Button2.PerformClick())
+
+        form = Start()
+
+        Assert.Equal({"Voyage", "Distance", "Speed", "DEP.TZ", "ARR.TZ"}, form.DGV1.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText))
+        Assert.Equal(0, form.DGV1.Rows.Count)
+        Assert.Empty(form.cbVoyage1.Items)
+        Assert.Empty(form.cbVoyage2.Items)
     End Sub
 
     <Fact>
