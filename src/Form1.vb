@@ -242,10 +242,11 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Date and time pickers are neither ComboBox nor TextBox, so SaveSettings stores nothing for
-    ''' them. For the pickers, this handler only recalculates.
+    ''' Date and time pickers and the tab control are neither ComboBox nor TextBox, so SaveSettings
+    ''' stores nothing for them. For these, this handler only recalculates, so the tab that is
+    ''' chosen shows results from the inputs it holds.
     ''' </summary>
-    Private Sub MyTextBoxes_TextChanged(sender As Object, e As EventArgs) Handles txtDISTANCE1.TextChanged, txtSPEED1.TextChanged, txtDISTANCE2.TextChanged, pDate1.KeyPress, pTime3.KeyPress, pTime1.KeyPress, pTime2.ValueChanged, pTime2.KeyPress, pTime1.ValueChanged, pDate3.ValueChanged, pDate3.KeyPress, pDate2.ValueChanged, pDate2.KeyPress, pDate1.ValueChanged, pTime3.ValueChanged
+    Private Sub MyTextBoxes_TextChanged(sender As Object, e As EventArgs) Handles txtDISTANCE1.TextChanged, txtSPEED1.TextChanged, txtDISTANCE2.TextChanged, pDate1.KeyPress, pTime3.KeyPress, pTime1.KeyPress, pTime2.ValueChanged, pTime2.KeyPress, pTime1.ValueChanged, pDate3.ValueChanged, pDate3.KeyPress, pDate2.ValueChanged, pDate2.KeyPress, pDate1.ValueChanged, pTime3.ValueChanged, TabControl1.SelectedIndexChanged
         SaveSettings(sender)
         CalcETA()
     End Sub

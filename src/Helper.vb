@@ -140,6 +140,8 @@ Module Helper
 
     Public Function getSPEED(ByVal DISTANCE As Double, ByVal DepDate As Date, ByVal DepTime As Date, ByVal ArrDate As Date, ByVal ArrTime As Date, ByVal DEP_TZ As String, ByVal ARR_TZ As String) As String
 
+        If (DEP_TZ = "") Or (ARR_TZ = "") Then Return "- - -"
+
         Dim TTA_MIN As Double
         Dim TTA_HRS As Double
 
@@ -174,6 +176,8 @@ Module Helper
     End Function
 
     Public Function getSTEAMTIME_BTW_DATES(ByVal DepDate As Date, ByVal DepTime As Date, ByVal ArrDate As Date, ByVal ArrTime As Date, ByVal DEP_TZ As String, ByVal ARR_TZ As String) As String
+
+        If (DEP_TZ = "") Or (ARR_TZ = "") Then Return ""
 
         Dim TTA_MIN As Double
         Dim TTA_HRS As Double

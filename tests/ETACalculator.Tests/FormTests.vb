@@ -133,6 +133,9 @@ Public Class FormTests
         ' From 05:00 UTC to 01:00 UTC the next day is 20 h.
         Assert.Equal("12.00 knots", form.CalculatedSPEED.Text)
         Assert.Equal("[TTG: 20 hrs]" & vbNewLine & "0 Days 20 Hours 0 Minutes", form.SteamTime2.Text)
+        ' A zone still empty gives the placeholders, as on the ETA tab.
+        Assert.Equal("- - -", Helper.getSPEED(240, form.pDate2.Value, form.pTime2.Value, form.pDate3.Value, form.pTime3.Value, "", "0"))
+        Assert.Equal("", Helper.getSTEAMTIME_BTW_DATES(form.pDate2.Value, form.pTime2.Value, form.pDate3.Value, form.pTime3.Value, "3", ""))
 
         form.txtDISTANCE2.Text = "0"
         Assert.Equal("- Check the Distance -", form.CalculatedSPEED.Text)
