@@ -26,13 +26,13 @@ Public Class Form1
         LoadVoyagesXML()
     End Sub
     Sub LoadSettings()
-        cbArrival_TZ1.SelectedItem = GetSetting(Settings_AppName, Settings_Section, (cbArrival_TZ1.Name), "00:00")
-        cbArrival_TZ2.SelectedItem = GetSetting(Settings_AppName, Settings_Section, (cbArrival_TZ2.Name), "00:00")
-        cbSpeed_TZ1.SelectedItem = GetSetting(Settings_AppName, Settings_Section, (cbSpeed_TZ1.Name), "00:00")
-        cbSpeed_TZ2.SelectedItem = GetSetting(Settings_AppName, Settings_Section, (cbSpeed_TZ2.Name), "00:00")
-        txtDISTANCE1.Text = GetSetting(Settings_AppName, Settings_Section, (txtDISTANCE1.Name), "0")
-        txtDISTANCE2.Text = GetSetting(Settings_AppName, Settings_Section, (txtDISTANCE2.Name), "0")
-        txtSPEED1.Text = GetSetting(Settings_AppName, Settings_Section, (txtSPEED1.Name), "0")
+        cbArrival_TZ1.SelectedItem = GetSetting(Settings_AppName, Settings_Section, cbArrival_TZ1.Name, "00:00")
+        cbArrival_TZ2.SelectedItem = GetSetting(Settings_AppName, Settings_Section, cbArrival_TZ2.Name, "00:00")
+        cbSpeed_TZ1.SelectedItem = GetSetting(Settings_AppName, Settings_Section, cbSpeed_TZ1.Name, "00:00")
+        cbSpeed_TZ2.SelectedItem = GetSetting(Settings_AppName, Settings_Section, cbSpeed_TZ2.Name, "00:00")
+        txtDISTANCE1.Text = GetSetting(Settings_AppName, Settings_Section, txtDISTANCE1.Name, "0")
+        txtDISTANCE2.Text = GetSetting(Settings_AppName, Settings_Section, txtDISTANCE2.Name, "0")
+        txtSPEED1.Text = GetSetting(Settings_AppName, Settings_Section, txtSPEED1.Name, "0")
     End Sub
 
     Sub SaveSettings(ctrl_for_saving As Control)
@@ -40,11 +40,10 @@ Public Class Form1
         If TypeOf (ctrl_for_saving) Is ComboBox Then
             Dim cb As ComboBox = CType(ctrl_for_saving, ComboBox)
             ' The setting key is the control's Name, so renaming a control loses its saved value.
-            SaveSetting(Settings_AppName, Settings_Section, (ctrl_for_saving.Name), cb.SelectedItem)
+            SaveSetting(Settings_AppName, Settings_Section, ctrl_for_saving.Name, cb.SelectedItem)
         End If
         If TypeOf (ctrl_for_saving) Is TextBox Then
-            Dim tb As TextBox = CType(ctrl_for_saving, TextBox)
-            SaveSetting(Settings_AppName, Settings_Section, (ctrl_for_saving.Name), tb.Text)
+            SaveSetting(Settings_AppName, Settings_Section, ctrl_for_saving.Name, ctrl_for_saving.Text)
         End If
 
     End Sub

@@ -84,7 +84,7 @@ Module Helper
         Dim r As New Dictionary(Of String, String)
         For Each t As TimeZoneInfo In TimeZoneInfo.GetSystemTimeZones()
 
-            Dim s As String = String.Format("{0}", t.DisplayName.Replace("(", "").Replace(")", "").Replace("UTC", "").Replace("+00:00", "00:00"))
+            Dim s As String = t.DisplayName.Replace("(", "").Replace(")", "").Replace("UTC", "").Replace("+00:00", "00:00")
 
             ' Only names that began with an offset pass. "(UTC) ..." is left with a leading space
             ' and is skipped.
@@ -203,8 +203,7 @@ Module Helper
 
         Try
             Dim d As Double = CDbl(Val(TTA_HRS).ToString("#.00"))
-            Dim r As String = String.Format("[TTG: {0} hrs]{1}{2}", d, vbNewLine, Form1.ConvertToSting(d))
-            Return r
+            Return String.Format("[TTG: {0} hrs]{1}{2}", d, vbNewLine, Form1.ConvertToSting(d))
         Catch ex As Exception
             Return ""
         End Try
