@@ -90,13 +90,13 @@ Module Helper
             ' and is skipped.
             If s.StartsWith("+") Or s.StartsWith("-") Or s.StartsWith("00:00") Then
 
-                Dim __sign = s.Split()(0)
-                Dim __name = s.Replace(__sign, "").Trim
+                Dim __offset = s.Split()(0)
+                Dim __name = s.Replace(__offset, "").Trim
 
                 ' Keys are offset strings such as "+05:30". Only the first zone listed for each
                 ' offset keeps the name.
-                If Not r.Keys.Contains(__sign) Then
-                    r.Add(__sign, __name)
+                If Not r.Keys.Contains(__offset) Then
+                    r.Add(__offset, __name)
                 End If
 
             End If
